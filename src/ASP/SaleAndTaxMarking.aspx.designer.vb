@@ -9,6 +9,7 @@ Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()> _
 Public Class fainterface_saleandtaxmarking_aspx
     Inherits Global.FAInterface_SaleAndTaxMarking
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
     Private Shared __stringResource As Object
@@ -1305,7 +1306,7 @@ Public Class fainterface_saleandtaxmarking_aspx
         UpdatePanel1 = panel
         panel.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control11))
         panel.ID = "UpdatePanel1"
-        CType(panel, IAttributeAccessor).SetAttribute("style", "margin-left: 3px")
+        If TypeOf panel Is IAttributeAccessor Then CType(panel, IAttributeAccessor).SetAttribute("style", "margin-left: 3px")
         Return panel
     End Function
 

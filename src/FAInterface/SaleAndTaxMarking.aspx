@@ -13,7 +13,7 @@
     <link href="../jqueryui/css/listbox.css" rel="stylesheet" />
      
     <link href="../CSS/jquery-DT-pagination.css" rel="stylesheet" type="text/css" />
-
+    <script type="text/javascript" src="SaleAndTaxMarking.js"></script>
 </head>
 <body>
 <div id="divErrorMessage" style="">
