@@ -8,8 +8,8 @@ WEB_PORT=${WEB_PORT:-8080}
 FCGI_PORT=${FCGI_PORT:-9000}
 run=$PWD/.run/$WEB_PORT
 
-dotnet build src/App.vbproj -nologo -v q
-dotnet build stubs/SignInStub.vbproj -nologo -v q
+dotnet build src/App.vbproj -nologo -v q -clp:NoSummary
+dotnet build stubs/SignInStub.vbproj -nologo -v q -clp:NoSummary
 
 service postgresql start >/dev/null
 as_postgres() { su postgres -c "psql -qtAc \"$1\""; }

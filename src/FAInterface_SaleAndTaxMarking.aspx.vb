@@ -333,7 +333,7 @@ Partial Class FAInterface_SaleAndTaxMarking
 
             Dim NoOfItemsInserted As Object = New Object()
             NoOfItemsInserted = _FAInterfaceBLL.SaveStoremark(itemList)
-            NoOfItemsInserted = _FAInterfaceBLL.SaveItemTax(taxitemList)
+            NoOfItemsInserted = NoOfItemsInserted And _FAInterfaceBLL.SaveItemTax(taxitemList)
             Dim dt As DataTable = _FAInterfaceBLL.GetStoreMaster(cmbStore.Value)
 
             ' A message is shown only when the save result is a Boolean. Any other result shows
