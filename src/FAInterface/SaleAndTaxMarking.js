@@ -44,8 +44,9 @@ function showAccounts(box, html) {
 var lookups = 0;
 
 document.addEventListener('keyup', function (e) {
-    var box = e.target, lookup = ++lookups;
+    var box = e.target;
     if (!box.name || !accountBox.test(box.name)) return;
+    var lookup = ++lookups;
     Sys.Net.WebServiceProxy.invoke('SaleAndTaxMarking.aspx', 'LoadAjax', false,
         { paramData: { Type: 'Purchase', sFilter: box.value, CtrlId: box.id } },
         function (html) { if (lookup === lookups) showAccounts(box, html); });
