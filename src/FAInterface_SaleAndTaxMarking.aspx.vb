@@ -163,6 +163,12 @@ Partial Class FAInterface_SaleAndTaxMarking
     Protected Sub counterok_Click(sender As Object, e As EventArgs) Handles counterok.ServerClick
         'Purchase account and tax account separate
         Dim dt As DataTable = _FAInterfaceBLL.GetStoreMaster(cmbStore.Value)
+        ' With no store chosen the look-up returns every store, and a store gone since the list was
+        ' filled returns none: neither has flags of its own to show.
+        If cmbStore.Value = "" Or dt.Rows.Count = 0 Then
+            _genFun.RunScript(Me, "ShowError('Warning','Please select Store');", True)
+            Exit Sub
+        End If
         ' Reads the flags from the first row of the selected store. "Y" means tax-based posting or
         ' separate tax heads; any other value takes the Else branch.
         If (dt.Rows(0).Item("Psc_Purchasetaxbased") = "Y") Then

@@ -56,6 +56,19 @@ Public Class PageTests
     End Sub
 
     <Fact>
+    Public Sub ShowMarking_WithoutStoreOrWithTheStoreGone_AsksForOne()
+        Dim browser As New Browser()
+        browser.Open()
+        Dim delta = browser.Post("counterok")
+        Assert.Contains("ShowError('Warning','Please select Store');", delta)
+        Assert.DoesNotContain("$hdnItemCatCode", delta)
+
+        ' A store removed after the list was filled.
+        Sql("DELETE FROM store_master WHERE st_code = 'S4'")
+        Assert.Contains("ShowError('Warning','Please select Store');", browser.Post("counterok", "cmbStore", "S4"))
+    End Sub
+
+    <Fact>
     Public Sub PageCategoryGrid_ShowsTheRowsAfterTheFifteenth()
         Dim browser As New Browser()
         browser.Open()
