@@ -122,7 +122,7 @@ Partial Class FAInterface_SaleAndTaxMarking
         sb.Append(HttpUtility.HtmlEncode(text.Substring(pos)))
         Return sb.ToString
     End Function
-    Sub FillRepeater(ByVal typ As Boolean, Optional ByVal all As String = "", Optional ByVal strKeywd As String = Nothing)
+    Sub FillGrdCategory(ByVal typ As Boolean, Optional ByVal all As String = "", Optional ByVal strKeywd As String = Nothing)
         Try
             Dim dt As New DataTable()
             dt = _FAInterfaceBLL.GetSaleAndTaxMarking(Session("HoCode"), cmbStore.Value)
@@ -208,12 +208,12 @@ Partial Class FAInterface_SaleAndTaxMarking
             If (dt.Rows(0).Item("Psc_Ptaxseperation") = "Y") Then
                 lbl_ptaxseperation.InnerText = "Purchase and Tax posting separate Account Heads"
                 GrdCategory.Visible = True
-                FillRepeater(False, cmbStore.Value, Nothing)
+                FillGrdCategory(False, cmbStore.Value, Nothing)
                 FillGrdTaxSec(False, cmbStore.Value, Nothing)
             Else
                 lbl_ptaxseperation.InnerText = "Purchase and Tax posting together into a Account Head"
                 GrdCategory.Visible = True
-                FillRepeater(False, cmbStore.Value, Nothing)
+                FillGrdCategory(False, cmbStore.Value, Nothing)
                 FillGrdTaxSec(False, cmbStore.Value, Nothing)
                 ' In category-based posting together, the single purchase and return boxes are
                 ' hidden instead of the split tax boxes.
@@ -234,7 +234,7 @@ Partial Class FAInterface_SaleAndTaxMarking
             ' Setting PageIndex alone does not redraw the grid; it has to be rebound from the data
             ' source.
             GrdCategory.PageIndex = e.NewPageIndex
-            FillRepeater(False, cmbStore.Value, Nothing)
+            FillGrdCategory(False, cmbStore.Value, Nothing)
         Catch ex As Exception
             Dim _genFun As GenFunction
             _genFun = New GenFunction()
@@ -350,7 +350,7 @@ Partial Class FAInterface_SaleAndTaxMarking
                     ' The category grid is reloaded only for category-based stores ("N").
                     ' Tax-based stores keep it hidden.
                     If (dt.Rows(0).Item("Psc_Purchasetaxbased") = "N") Then
-                        FillRepeater(False, "", Nothing)
+                        FillGrdCategory(False, "", Nothing)
                     End If
                 Else
                     _genFun.RunScript(Me, "ShowError('Error','There is an Error')", True)
