@@ -337,15 +337,14 @@ Partial Class FAInterface_SaleAndTaxMarking
                 Next
             End With
 
-            Dim NoOfItemsInserted As Object = New Object()
-            NoOfItemsInserted = _FAInterfaceBLL.SaveStoremark(itemList)
-            NoOfItemsInserted = NoOfItemsInserted And _FAInterfaceBLL.SaveItemTax(taxitemList)
+            Dim isSaved As Object = _FAInterfaceBLL.SaveStoremark(itemList)
+            isSaved = isSaved And _FAInterfaceBLL.SaveItemTax(taxitemList)
             Dim dt As DataTable = _FAInterfaceBLL.GetStoreMaster(cmbStore.Value)
 
             ' A message is shown only when the save result is a Boolean. Any other result shows
             ' nothing.
-            If TypeOf (NoOfItemsInserted) Is Boolean Then
-                If NoOfItemsInserted Then
+            If TypeOf (isSaved) Is Boolean Then
+                If isSaved Then
                     _genFun.RunScript(Me, "ShowError('Info','Data Saved Successfully')", True)
                     ' The category grid is reloaded only for category-based stores ("N").
                     ' Tax-based stores keep it hidden.
