@@ -36,8 +36,6 @@ Partial Class FAInterface_SaleAndTaxMarking
             End If
 
         Catch ex As Exception
-            Dim _genFun As GenFunction
-            _genFun = New GenFunction()
             _genFun.AddToLogFile("FA_SaleAndTaxMarking: Page_Load:" + ex.Message, Nothing, "", "")
         End Try
     End Sub
@@ -49,10 +47,9 @@ Partial Class FAInterface_SaleAndTaxMarking
     <WebMethod()>
     Public Shared Function LoadAjax(ByVal paramData As Dictionary(Of String, String)) As String
         Dim _FAInterfaceBLL As New FAInterfaceBLL
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim sbGLData As StringBuilder = New StringBuilder
 
-        sbGLData.Append("")
         Try
             ' A missing session value has length 0, so it counts as expired. The reply is still an
             ' HTML list so the client can show it like a search result.
@@ -124,8 +121,7 @@ Partial Class FAInterface_SaleAndTaxMarking
     End Function
     Sub FillGrdCategory(ByVal typ As Boolean, Optional ByVal all As String = "", Optional ByVal strKeywd As String = Nothing)
         Try
-            Dim dt As New DataTable()
-            dt = _FAInterfaceBLL.GetSaleAndTaxMarking(Session("HoCode"), cmbStore.Value)
+            Dim dt As DataTable = _FAInterfaceBLL.GetSaleAndTaxMarking(Session("HoCode"), cmbStore.Value)
             ' An empty result still rebinds the grid with Nothing, so rows from a previously
             ' selected store are cleared before the warning is shown.
             If dt.Rows.Count > 0 And Not IsNothing(dt) Then
@@ -138,14 +134,12 @@ Partial Class FAInterface_SaleAndTaxMarking
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim _genFun = New GenFunction
             _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
     Sub FillGrdTaxSec(ByVal typ As Boolean, Optional ByVal all As String = "", Optional ByVal strKeywd As String = Nothing)
         Try
-            Dim dt As New DataTable()
-            dt = _FAInterfaceBLL.GetTaxMarking(Session("HoCode"), cmbStore.Value)
+            Dim dt As DataTable = _FAInterfaceBLL.GetTaxMarking(Session("HoCode"), cmbStore.Value)
             If dt.Rows.Count > 0 And Not IsNothing(dt) Then
                 GrdTaxSec.DataSource = dt
                 GrdTaxSec.DataBind()
@@ -156,7 +150,6 @@ Partial Class FAInterface_SaleAndTaxMarking
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim _genFun = New GenFunction
             _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -236,8 +229,6 @@ Partial Class FAInterface_SaleAndTaxMarking
             GrdCategory.PageIndex = e.NewPageIndex
             FillGrdCategory(False, cmbStore.Value, Nothing)
         Catch ex As Exception
-            Dim _genFun As GenFunction
-            _genFun = New GenFunction()
             _genFun.AddToLogFile("FA_SaleAndTaxMarking: GrdCategory_PageIndexChanging:" + ex.Message, Nothing, "", "")
         End Try
     End Sub
@@ -246,8 +237,6 @@ Partial Class FAInterface_SaleAndTaxMarking
             GrdTaxSec.PageIndex = e.NewPageIndex
             FillGrdTaxSec(False, cmbStore.Value, Nothing)
         Catch ex As Exception
-            Dim _genFun As GenFunction
-            _genFun = New GenFunction()
             _genFun.AddToLogFile("FA_SaleAndTaxMarking: GrdTaxSec_PageIndexChanging:" + ex.Message, Nothing, "", "")
         End Try
     End Sub
@@ -356,7 +345,6 @@ Partial Class FAInterface_SaleAndTaxMarking
                 End If
             End If
         Catch ex As Exception
-            Dim _genFun = New GenFunction
             _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
