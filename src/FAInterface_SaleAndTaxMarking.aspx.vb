@@ -348,21 +348,5 @@ Partial Class FAInterface_SaleAndTaxMarking
             _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
-    Protected Sub GrdTaxSec_RowCreated(sender As Object, e As GridViewRowEventArgs) Handles GrdTaxSec.RowCreated
-        Dim rowIndex As Integer = 0
-
-        Dim header As GridViewRow
-        header = New GridViewRow(rowIndex, 0, DataControlRowType.Header, DataControlRowState.Normal)
-        Dim tableCell As TableCell = Nothing
-        Dim row As GridViewRow = Nothing
-        Dim headerCell As TableHeaderCell = Nothing
-        Dim grid As GridView = Nothing
-        Try
-
-        Catch ex As Exception
-
-            Throw
-        End Try
-    End Sub
 
 End Class
