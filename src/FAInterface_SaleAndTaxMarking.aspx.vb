@@ -180,16 +180,16 @@ Partial Class FAInterface_SaleAndTaxMarking
                 ' the rows. Controls with Visible set to False are not rendered.
                 With GrdTaxSec
                     For i As Integer = 0 To GrdTaxSec.Rows.Count - 1
-                        CType(.Rows(i).FindControl("txtPurcgst"), HtmlInputText).Visible = False
-                        CType(.Rows(i).FindControl("txtpursgst"), HtmlInputText).Visible = False
-                        CType(.Rows(i).FindControl("txtpurigst"), HtmlInputText).Visible = False
-                        CType(.Rows(i).FindControl("txtpurcess"), HtmlInputText).Visible = False
+                        .Rows(i).FindControl("txtPurcgst").Visible = False
+                        .Rows(i).FindControl("txtpursgst").Visible = False
+                        .Rows(i).FindControl("txtpurigst").Visible = False
+                        .Rows(i).FindControl("txtpurcess").Visible = False
 
 
-                        CType(.Rows(i).FindControl("txtRetcgst"), HtmlInputText).Visible = False
-                        CType(.Rows(i).FindControl("txtRetsgst"), HtmlInputText).Visible = False
-                        CType(.Rows(i).FindControl("txtRetigst"), HtmlInputText).Visible = False
-                        CType(.Rows(i).FindControl("txtRetcess"), HtmlInputText).Visible = False
+                        .Rows(i).FindControl("txtRetcgst").Visible = False
+                        .Rows(i).FindControl("txtRetsgst").Visible = False
+                        .Rows(i).FindControl("txtRetigst").Visible = False
+                        .Rows(i).FindControl("txtRetcess").Visible = False
 
                     Next
                 End With
@@ -212,8 +212,8 @@ Partial Class FAInterface_SaleAndTaxMarking
                 ' hidden instead of the split tax boxes.
                 With GrdTaxSec
                     For i As Integer = 0 To GrdTaxSec.Rows.Count - 1
-                        CType(.Rows(i).FindControl("txtpurchase"), HtmlInputText).Visible = False
-                        CType(.Rows(i).FindControl("txtReturn"), HtmlInputText).Visible = False
+                        .Rows(i).FindControl("txtpurchase").Visible = False
+                        .Rows(i).FindControl("txtReturn").Visible = False
 
                     Next
                 End With
